@@ -20,7 +20,7 @@ Public Class NeedAlternateTempDir
     ''' AltTempDir.lmax.
     ''' </summary>
     Private Sub NeedAlternateTempDir_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Label1.Text = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(Label1.Text, "_PKG_", Pkg.name), "_NCHARS_", AltTempDir.lmax)
+        Label1.Text = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(Label1.Text, "_PKG_", Pkg.name), "_NCHARS_", CStr(AltTempDir.lmax))
     End Sub
 
     Private Sub Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse.Click

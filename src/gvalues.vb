@@ -61,7 +61,7 @@ Public Class gvalues
                     g(ff) = CDbl(toks(ff))
                 Next ff
                 ' Sort before filling the boxes so both lists show ascending order.
-                MySort(g, nSelectedg, increasing:=True)
+                MySort(g, nSelectedg, asdouble:=True)
                 For ff = 0 To nSelectedg
                     gbox.Items.Add(g(ff))
                     gvalues2drop.Items.Add(g(ff))
@@ -82,7 +82,7 @@ Public Class gvalues
                     Loop
                     FileClose(1)
 
-                    MySort(gFromFile2sort, lastline, increasing:=True)
+                    MySort(gFromFile2sort, lastline, asdouble:=True)
                     For ff = 0 To lastline
                         gbox.Items.Add(gFromFile2sort(ff))
                     Next ff
@@ -175,7 +175,7 @@ Public Class gvalues
                     ' Increment before storing so nSelectedg stays the last index. g has max.g.len
                     ' + 1 slots (0 to max.g.len).
                     nSelectedg += 1 : g(nSelectedg) = gtemp
-                    MySort(g, nSelectedg, increasing:=True)
+                    MySort(g, nSelectedg, asdouble:=True)
                     UpdateGList()
                     ' Index max.g.len - 1 means max.g.len values are held, so the entry box is
                     ' hidden until one is dropped.
