@@ -31,6 +31,10 @@ Public Class Menu
         ' The designer starts this item disabled, so it stays off when there are no scripts.
         RunFromScript.Enabled = (nScripts > 0)
         CheckPackageMoreRecentVersionAvailability(Pkg.name)
+        If MoreRecentVersionAvailable Then
+            NewVersionAvailable.Text = "Version " & MoreRecentVersion & " of " & Pkg.name & " is now available from our website"
+            NewVersionAvailable.Visible = True
+        End If
         lblVersion.Text = "version " + Pkg.CurrentVersion
         Text += " version " + Pkg.CurrentVersion
     End Sub

@@ -51,6 +51,9 @@ Public Class Msg
 			DialogResult = DialogResult.OK
 		End If
 	End Sub
+	Private Sub File2Resume_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles File2Resume.LinkClicked
+		System.Diagnostics.Process.Start(File2Resume.Text)
+	End Sub
 	Private Sub No_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles No.Click
 		' No also closes with OK, so callers must check Restart, not DialogResult, to know whether
 		' to rerun.

@@ -79,6 +79,7 @@ Public Class Prevalence
                            Handles momentstoparms.Click
         Dim moments As New Moments2Parms, ok As Boolean = True
         moments.parm = "prevalence"
+        moments.parmLabel.Text = SELLENOR.moments2parms.parmLabel.Text
         'If parameters inherited from a previous exposure are given in terms of (mu, sigma)
         If Not DefinedThroughMoments Then
             ok = PreValidatedParms()

@@ -239,7 +239,7 @@ Module SELLENOR
     Private NeedAlternateTempDir As New NeedAlternateTempDir
     Private NewVersionAvailable As New NewVersionAvailable
     Private Menu As New Menu
-    Private moments2parms As New Moments2Parms
+    Public moments2parms As New Moments2Parms
     Public File2ResumeIsOk, AnyODC As Boolean
     Public InstructionsManual As String
     Public MinVersion2Resume As String

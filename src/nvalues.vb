@@ -215,6 +215,10 @@ Partial Public Class nvalues
         End If
     End Sub
 
+    Private Sub mnuAddSampleSizesSequence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAddSampleSizesSequence.Click
+        If lnk2PanelSeq.Text <> "Hide" Then lnk2PanelSeq_LinkClicked(sender, Nothing)
+    End Sub
+
     Private Sub lnkClearAllEntries_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkClearAllEntries.LinkClicked
         Dim i As Integer = 0
         Do
