@@ -116,8 +116,7 @@ Public Class JobTests
     <Fact>
     Public Sub NewVersionCheckReadsTheChangeLogAndTheDoNotAskAgainFile()
         Dim dir = NewFolder()
-        File.WriteAllText(Path.Combine(dir, "changelog.html"), "<html><!-- Current version: 1.0.2 --></html>")
-        SELLENOR.Pkg.ChangeLog = New Uri(Path.Combine(dir, "changelog.html")).AbsoluteUri
+        SELLENOR.Pkg.ChangeLog = ChangeLogAt(dir, "1.0.2")
         SELLENOR.Pkg.CurrentVersion = "1.0.1"
         SELLENOR.Outfile.DoNotAskMeAgain = Path.Combine(dir, "dna.txt")
         CheckPackageMoreRecentVersionAvailability("SELLENOR")
@@ -335,8 +334,7 @@ Public Class JoinTests
     <Fact>
     Public Sub MenuShowsTheNewerVersion()
         Dim dir = NewFolder()
-        File.WriteAllText(Path.Combine(dir, "changelog.html"), "<!-- Current version: 1.0.2 -->")
-        SELLENOR.Pkg.ChangeLog = New Uri(Path.Combine(dir, "changelog.html")).AbsoluteUri
+        SELLENOR.Pkg.ChangeLog = ChangeLogAt(dir, "1.0.2")
         SELLENOR.Pkg.CurrentVersion = "1.0.1"
         SELLENOR.Pkg.name = "SELLENOR"
         SELLENOR.Outfile.DoNotAskMeAgain = Path.Combine(dir, "dna.txt")

@@ -54,12 +54,18 @@ Friend Module Robot
     ''' sends: the header (arguments 1 to 8) and then the action's own.
     ''' </summary>
     Public Sub RunMain(ByVal dir As String, ByVal changeLogVersion As String, ByVal ParamArray actionArgs() As String)
-        File.WriteAllText(Path.Combine(dir, "changelog.html"), "<!-- Current version: " & changeLogVersion & " -->")
-        Dim header = {"VBSELLENOR.exe", "SELLENOR", "1.0.1", "http://www.bayes-software.example", New Uri(Path.Combine(dir, "changelog.html")).AbsoluteUri,
+        Dim header = {"VBSELLENOR.exe", "SELLENOR", "1.0.1", "http://www.bayes-software.example", ChangeLogAt(dir, changeLogVersion),
                       Path.Combine(dir, "dna.txt"), Path.Combine(dir, "settings.txt"), "False", dir}
         GetType(SELLENOR).GetField("args", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, header.Concat(actionArgs).ToArray())
         SELLENOR.main()
     End Sub
+
+    ''' <summary>Writes a change log naming the current version and returns its file:// address.</summary>
+    Public Function ChangeLogAt(ByVal dir As String, ByVal version As String) As String
+        Dim file = Path.Combine(dir, "changelog.html")
+        IO.File.WriteAllText(file, "<html><!-- Current version: " & version & " --></html>")
+        Return New Uri(file).AbsoluteUri
+    End Function
 
     ''' <summary>Runs main once (action 91, whose dialog is closed) so that keys and options are set as main sets them.</summary>
     Public Sub Started()
