@@ -67,12 +67,14 @@ Friend Module Robot
         Return New Uri(file).AbsoluteUri
     End Function
 
-    ''' <summary>Runs main once (action 91, whose dialog is closed) so that keys and options are set as main sets them.</summary>
+    ''' <summary>Runs main once (action 91, whose dialog is closed) so that keys and options are set as main sets them,
+    ''' then puts back the module state that a test may have changed and the program starts with.</summary>
     Public Sub Started()
         If SELLENOR.key.OUTFILE Is Nothing Then Closing(Sub() RunMain(NewFolder(), "1.0.1", "91", "none.html"))
         SELLENOR.ReviewingParms = False
         SELLENOR.RevisitingProblem = False
         SELLENOR.RunFromScripts = False
+        SELLENOR.MoreRecentVersionAvailable = False
     End Sub
 End Module
 
