@@ -49,7 +49,7 @@ Partial Class Surrogate
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(VB_SELLENOR.Surrogate.d))
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Surrogate))
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.TestLabel = New System.Windows.Forms.Label()
