@@ -63,8 +63,17 @@ Public Class NeedAlternateTempDir
         Dim dirInfo As New System.IO.DirectoryInfo(path)
         Const ReadOnlyAttribute As System.IO.FileAttributes = System.IO.FileAttributes.ReadOnly
 
-        ' Only the ReadOnly attribute is tested; nothing is written to confirm access.
+        ' The ReadOnly attribute is tested, then a file is written and removed to confirm access.
         IsWritableDirectory = Not ((dirInfo.Attributes And ReadOnlyAttribute) = ReadOnlyAttribute)
+        If IsWritableDirectory Then
+            Try
+                Dim probe As String = System.IO.Path.Combine(path, System.IO.Path.GetRandomFileName())
+                System.IO.File.Create(probe).Close()
+                System.IO.File.Delete(probe)
+            Catch ex As Exception
+                IsWritableDirectory = False
+            End Try
+        End If
     End Function
 
 End Class

@@ -318,6 +318,9 @@ Public Class JobTests
         f.Show()
         Assert.Contains("written by SELLENOR, that leaves 40 characters", f.Label1.Text)
         Assert.EndsWith("Temporary directory not selected.", Closing(Sub() f.Ok.PerformClick()).Single())
+        f.FolderBrowserDialog1.SelectedPath = "/sys/kernel" ' no read-only attribute, yet no file can be written there
+        Assert.EndsWith("(/sys/kernel) is not writable.", Closing(Sub() f.Browse.PerformClick()).Last())
+        Assert.Equal("", SELLENOR.AltTempDir.location)
         Assert.Equal(DialogResult.None, f.DialogResult)
         f.Dispose()
     End Sub
