@@ -152,7 +152,7 @@ Partial Class MySampleSizes
         Me.Target.Name = "Target"
         Me.Target.Size = New System.Drawing.Size(40, 20)
         Me.Target.TabIndex = 17
-        Me.Target.Text = "0;95"
+        Me.Target.Text = "0.95"
         Me.Target.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'sentence

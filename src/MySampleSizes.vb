@@ -36,6 +36,7 @@ Public Class MySampleSizes
 
         If IsNumeric(Target.Text) Then
             If ForbiddenDecimalCharacter(Target.Text, "") Then
+                OK = False
                 MsgBox(AnyCommaInNumericEntryMsg, MsgBoxStyle.Exclamation, "Ambiguous values")
             Else
                 HPDtarget = CDbl(Target.Text)
@@ -75,6 +76,7 @@ Public Class MySampleSizes
             End If
             ' Worst percentage must lie between 0 and 100
             If ForbiddenDecimalCharacter(WorstPcnt, "") Then
+                OK = False
                 MsgBox(AnyCommaInNumericEntryMsg, MsgBoxStyle.Exclamation, "Ambiguous values")
                 GoTo ConclusionPart
             End If

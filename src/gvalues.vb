@@ -14,7 +14,7 @@ Public Class gvalues
     ''' <summary>
     ''' Index of the last value in g, not a count: -1 means the list is empty and 0 means one value.
     ''' </summary>
-    Public nSelectedg As Integer
+    Public nSelectedg As Integer = -1
     Private ndigits As Integer = 2
     Public FirstLoad As Boolean = True
 

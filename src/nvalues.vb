@@ -20,7 +20,7 @@ Partial Public Class nvalues
     ''' Index of the last value in GivenN, not a count; below zero means the list is empty, which
     ''' Ok_Click and DropN check.
     ''' </summary>
-    Public nGivenN As Integer
+    Public nGivenN As Integer = -1
     ''' <summary>
     ''' From, To, By and Len boxes by index 0 to 3; wLocked stores one of these indexes.
     ''' </summary>

@@ -200,6 +200,12 @@ Public Class JobTests
         Dim sizes As New MySampleSizes
         sizes.Show()
         sizes.WorstLen.Checked = True
+        sizes.Target.Text = "0,95"
+        Assert.StartsWith("Ambiguous values", Closing(Sub() sizes.Ok.PerformClick()).Single())
+        sizes.Target.Text = "0.95"
+        sizes.WorstLenGamma.Text = "90,5"
+        Assert.StartsWith("Ambiguous values", Closing(Sub() sizes.Ok.PerformClick()).Single())
+        Assert.Equal(DialogResult.None, sizes.DialogResult)
         sizes.WorstLenGamma.Text = "90"
         sizes.Ok.PerformClick()
         Assert.Equal(DialogResult.OK, sizes.DialogResult)
@@ -209,7 +215,7 @@ Public Class JobTests
         sizes.Dispose()
 
         SELLENOR.max.n.len = 10
-        Dim n As New nvalues With {.nGivenN = -1}
+        Dim n As New nvalues
         n.Show()
         n.nbox.Text = "150"
         n.acceptnewnvalue.PerformClick()
@@ -219,6 +225,15 @@ Public Class JobTests
         Assert.Equal(DialogResult.OK, n.DialogResult)
         Assert.Equal("100 150 200 300", SELLENOR.Problem.NList)
         n.Dispose()
+
+        SELLENOR.max.g.len = 5
+        Dim g As New gvalues
+        g.Show()
+        g.gbox.Text = "2"
+        g.acceptnewgvalue.PerformClick()
+        g.Ok.PerformClick()
+        Assert.Equal("2", SELLENOR.Problem.gList)
+        g.Dispose()
     End Sub
 
     <Fact>
