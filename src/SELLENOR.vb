@@ -791,9 +791,10 @@ Module SELLENOR
 
     ''' <summary>
     ''' Works on the inclusive upper index lz, not on a count. Once a value is flagged as a
-    ''' duplicate it is never compared or moved again. Example: {3,1,3,2} with lz = 3 becomes
-    ''' {1,2,3,2} with lz = 2. When asdouble is False, the swapped-out value goes through CInt, so
-    ''' the elements must already be whole numbers.
+    ''' duplicate it is never compared again, and the distinct values then close up over the
+    ''' flagged slots. Example: {1,1,2} with lz = 2 becomes {1,2,2} with lz = 1. When asdouble is
+    ''' False, the swapped-out value goes through CInt, so the elements must already be whole
+    ''' numbers.
     ''' </summary>
     Public Sub MySort(ByRef z As Array, ByRef lz As Integer, ByVal asdouble As Boolean)
         'this function sorts the elements of z from the smallest to the largest
@@ -823,6 +824,13 @@ Module SELLENOR
                         End If
                     End If
                 Next
+            End If
+        Next
+        k = 0
+        For j = 0 To lz
+            If Not Duplicated(j) Then
+                z(k) = z(j)
+                k += 1
             End If
         Next
         lz = lz - duplicates

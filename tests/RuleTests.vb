@@ -41,6 +41,11 @@ Public Class RuleTests
         MySort(z, lz, True)
         Assert.Equal(2, lz)
         Assert.Equal({1.0, 2.0, 3.0}, z.Cast(Of Double).Take(3))
+        Dim repeatFirst As Array = New Double() {1, 1, 2}
+        Dim lr = 2
+        MySort(repeatFirst, lr, True)
+        Assert.Equal(1, lr)
+        Assert.Equal({1.0, 2.0}, repeatFirst.Cast(Of Double).Take(2))
         Dim n As Array = New Integer() {500, 100, 500}
         Dim ln = 2
         MySort(n, ln, False)
