@@ -161,15 +161,18 @@ Public Class ScriptsList
             RegisterSelectedScripts()
 
             Dim s, s2 As Integer
+            Dim indexed(nscripts - 1) As Boolean
             For s = 0 To nscripts - 1
-                ' Labels are compared lower-cased, so "b" and "B" sort the same.
+                ' Labels are compared lower-cased, so "b" and "B" sort the same; the indexed flags
+                ' give such scripts distinct slots.
                 lbl(s) = script(s).lbl.ToLower
             Next
             System.Array.Sort(lbl)
             For s = 0 To nscripts - 1
                 For s2 = 0 To nscripts - 1
-                    If script(s2).lbl.ToLower = lbl(s) Then
+                    If script(s2).lbl.ToLower = lbl(s) And Not indexed(s2) Then
                         scriptindex(s) = s2
+                        indexed(s2) = True
                         Exit For
                     End If
                 Next
@@ -237,7 +240,7 @@ Public Class ScriptsList
                 If script(s).AskOverwritePermission Then
                     msg = "Running script " & script(s).lbl & " would write output to file " & script(s).HtmlOutfile & "," & vbCr & vbLf
                     msg &= "which already exists." & vbCr & vbLf & vbCr & vbLf & "Overwrite?"
-                    mr = MsgBox(msg, vbYesNo + vbCritical + vbQuestion, "Possible overwrite")
+                    mr = MsgBox(msg, vbYesNo + vbCritical, "Possible overwrite")
                     If mr = MsgBoxResult.No Then
                         SaveFileDialog1.Filter = Pkg.name & " Output File (*.html)|*.html"
                         SaveFileDialog1.Title = "Save " & script(s).lbl & " Output As:"
