@@ -998,6 +998,7 @@ Module SELLENOR
                             ' sample size determination further down.
                             previousUserSelection = PgmOption.MySSizes
                             TempProblem.NList = ParmValue(aline, False)
+                            TempProblem.nGivenN = nTokens(TempProblem.NList)
 
                         ElseIf Regex.IsMatch(aline, key.OPTSSIZE) Then
                             OptSSize = ParmValue(aline)

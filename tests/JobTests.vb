@@ -310,6 +310,7 @@ Public Class JobTests
         Assert.Equal(SELLENOR.PgmOption.MySSizes, SELLENOR.previousUserSelection)
         Assert.True(SELLENOR.CovgIsFixed)
         Assert.Equal("100 200", SELLENOR.Problem.NList)
+        Assert.Equal(1, SELLENOR.Problem.nGivenN)
         Assert.Equal("95%-worst HPD length", SELLENOR.Outcome)
     End Sub
 
