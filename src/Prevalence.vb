@@ -231,9 +231,9 @@ Public Class Prevalence
                     AnEntry = AnEntry + 1
                     PreviousExposure(AnEntry).label = LineInput(1)
                     wrd = MySplit(LineInput(1))
-                    ' A record whose second line splits into nothing adds no list item, but
-                    ' AnEntry still advances.
-                    If wrd.Length > 0 Then
+                    ' A record whose second line is blank adds no list item, and the next record
+                    ' takes its slot, so card minus the selected row still finds each entry.
+                    If wrd(0).Length > 0 Then
                         PreviousExposures.Items.Insert(0, PreviousExposure(AnEntry).label)
                         card = AnEntry
                         PreviousExposure(AnEntry).DefinedThroughMoments = CBool(wrd(0))
@@ -250,6 +250,8 @@ Public Class Prevalence
                                              PreviousExposure(AnEntry).mu, _
                                              PreviousExposure(AnEntry).sigma)
                         End If
+                    Else
+                        AnEntry = AnEntry - 1
                     End If
                 Loop Until EOF(1)
                 FileClose(1)

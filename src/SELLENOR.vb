@@ -897,9 +897,9 @@ Module SELLENOR
                             IsTemplate = CType(ParmValue(aline), Boolean)
                             Exit Do
                         End If
+                    ElseIf aline = "-->" Then
+                        Exit Do
                     End If
-                ElseIf aline = "-->" Then
-                    Exit Do
                 End If
             Loop
             FileClose(1)
@@ -1038,9 +1038,9 @@ Module SELLENOR
                         ElseIf keyword = key.SAVEODC Then
                             TempProblem.SaveODC = CType(ParmValue(aline), Boolean)
                         ElseIf keyword = key.SURROGATELABEL(1) Then
-                            TempProblem.Surrogate(1).label = CStr(ParmValue(aline))
+                            TempProblem.Surrogate(1).label = CStr(ParmValue(aline, False))
                         ElseIf keyword = key.SURROGATELABEL(0) Then
-                            TempProblem.Surrogate(0).label = CStr(ParmValue(aline))
+                            TempProblem.Surrogate(0).label = CStr(ParmValue(aline, False))
                         ElseIf keyword = key.SURROGATESENSSPEC(1) Then
                             aline = ParmValue(aline, False)
                             str = MySplit(aline)

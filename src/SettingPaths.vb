@@ -82,7 +82,7 @@ Public Class SettingPaths
             If fileExt = ".lnk" Then
                 Dim msg As String = "Sorry, shortcuts are not allowed." + vbCrLf + vbCrLf + "Please drag-and-drop the relevant .exe file onto button or click it to browse to .exe file."
                 MsgBox(msg, MsgBoxStyle.Exclamation, "Shortcuts not allowed")
-            ElseIf System.Text.RegularExpressions.Regex.Match(file, "winbugs", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Success Then
+            ElseIf System.Text.RegularExpressions.Regex.Match(System.IO.Path.GetFileName(file), "winbugs", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Success Then
                 WinBugs.Text = file
             End If
         End If

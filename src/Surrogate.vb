@@ -136,7 +136,7 @@ Public Class Surrogate
                     ' Data fields: 0 is the sensitivity flag, 1 and 2 are alpha/beta or mu/sigma,
                     ' 3 is the specificity flag, 4 and 5 are the matching specificity pair.
                     DataItems = MySplit(LineInput(5))
-                    If DataItems.Length > 0 Then
+                    If DataItems(0).Length > 0 Then
                         ' Inserting at the top puts the list in reverse file order, so the newest
                         ' record shows first.
                         PreviousSurrogatesListBox.Items.Insert(0, PreviousSurrogate(pop, AnyPreviousSurrogates).label)
@@ -175,6 +175,8 @@ Public Class Surrogate
                                 PreviousSurrogate(pop, AnyPreviousSurrogates).spec.sigma)
                         End If
 
+                    Else
+                        AnyPreviousSurrogates = AnyPreviousSurrogates - 1
                     End If
 
                 Loop While Not (EOF(5))

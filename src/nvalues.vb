@@ -66,6 +66,7 @@ Partial Public Class nvalues
                 drop.Visible = True
                 nvalues2drop.Items.Clear()
                 MySort(GivenN, nGivenN, False)
+                NAvailableSSizes = max.n.len - nGivenN - 1
                 For i = 0 To nGivenN
                     nvalues2drop.Items.Add(GivenN(i).ToString)
                 Next
