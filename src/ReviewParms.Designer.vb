@@ -30,13 +30,13 @@ Partial Class ReviewParms
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents PrevInCasesChange As System.Windows.Forms.Button
+    Friend WithEvents SurrogateInCasesChange As System.Windows.Forms.Button
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents PrevInControlsChange As System.Windows.Forms.Button
     Friend WithEvents lblCases As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
@@ -70,7 +70,7 @@ Partial Class ReviewParms
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents SurrogateInControlsChange As System.Windows.Forms.Button
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents lblSensInControls As System.Windows.Forms.Label
@@ -123,13 +123,13 @@ Partial Class ReviewParms
         Me.Label6 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.PrevInCasesChange = New System.Windows.Forms.Button
+        Me.SurrogateInCasesChange = New System.Windows.Forms.Button
         Me.Label9 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
-        Me.Button4 = New System.Windows.Forms.Button
+        Me.PrevInControlsChange = New System.Windows.Forms.Button
         Me.lblCases = New System.Windows.Forms.Label
         Me.Label13 = New System.Windows.Forms.Label
         Me.Label14 = New System.Windows.Forms.Label
@@ -166,7 +166,7 @@ Partial Class ReviewParms
         Me.lblBetaSpecInControls = New System.Windows.Forms.Label
         Me.Label18 = New System.Windows.Forms.Label
         Me.lblSpecInControls = New System.Windows.Forms.Label
-        Me.Button3 = New System.Windows.Forms.Button
+        Me.SurrogateInControlsChange = New System.Windows.Forms.Button
         Me.lblBetaSensInControls = New System.Windows.Forms.Label
         Me.Label20 = New System.Windows.Forms.Label
         Me.Label19 = New System.Windows.Forms.Label
@@ -402,29 +402,29 @@ Partial Class ReviewParms
         Me.Label8.TabIndex = 18
         Me.Label8.Text = "in controls"
         '
-        'Button1
+        'PrevInCasesChange
         '
-        Me.Button1.BackColor = System.Drawing.Color.PaleGoldenrod
-        Me.Button1.Cursor = System.Windows.Forms.Cursors.PanEast
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.Navy
-        Me.Button1.Location = New System.Drawing.Point(24, 40)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(72, 24)
-        Me.Button1.TabIndex = 19
-        Me.Button1.Text = "Change >>"
+        Me.PrevInCasesChange.BackColor = System.Drawing.Color.PaleGoldenrod
+        Me.PrevInCasesChange.Cursor = System.Windows.Forms.Cursors.PanEast
+        Me.PrevInCasesChange.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PrevInCasesChange.ForeColor = System.Drawing.Color.Navy
+        Me.PrevInCasesChange.Location = New System.Drawing.Point(24, 40)
+        Me.PrevInCasesChange.Name = "PrevInCasesChange"
+        Me.PrevInCasesChange.Size = New System.Drawing.Size(72, 24)
+        Me.PrevInCasesChange.TabIndex = 19
+        Me.PrevInCasesChange.Text = "Change >>"
         '
-        'Button2
+        'SurrogateInCasesChange
         '
-        Me.Button2.BackColor = System.Drawing.Color.PaleGoldenrod
-        Me.Button2.Cursor = System.Windows.Forms.Cursors.PanEast
-        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button2.ForeColor = System.Drawing.Color.Navy
-        Me.Button2.Location = New System.Drawing.Point(32, 160)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(80, 32)
-        Me.Button2.TabIndex = 24
-        Me.Button2.Text = "Change >>"
+        Me.SurrogateInCasesChange.BackColor = System.Drawing.Color.PaleGoldenrod
+        Me.SurrogateInCasesChange.Cursor = System.Windows.Forms.Cursors.PanEast
+        Me.SurrogateInCasesChange.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SurrogateInCasesChange.ForeColor = System.Drawing.Color.Navy
+        Me.SurrogateInCasesChange.Location = New System.Drawing.Point(32, 160)
+        Me.SurrogateInCasesChange.Name = "SurrogateInCasesChange"
+        Me.SurrogateInCasesChange.Size = New System.Drawing.Size(80, 32)
+        Me.SurrogateInCasesChange.TabIndex = 24
+        Me.SurrogateInCasesChange.Text = "Change >>"
         '
         'Label9
         '
@@ -465,17 +465,17 @@ Partial Class ReviewParms
         Me.Label12.Size = New System.Drawing.Size(8, 120)
         Me.Label12.TabIndex = 21
         '
-        'Button4
+        'PrevInControlsChange
         '
-        Me.Button4.BackColor = System.Drawing.Color.PaleGoldenrod
-        Me.Button4.Cursor = System.Windows.Forms.Cursors.PanEast
-        Me.Button4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button4.ForeColor = System.Drawing.Color.Navy
-        Me.Button4.Location = New System.Drawing.Point(24, 72)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(72, 24)
-        Me.Button4.TabIndex = 26
-        Me.Button4.Text = "Change >>"
+        Me.PrevInControlsChange.BackColor = System.Drawing.Color.PaleGoldenrod
+        Me.PrevInControlsChange.Cursor = System.Windows.Forms.Cursors.PanEast
+        Me.PrevInControlsChange.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PrevInControlsChange.ForeColor = System.Drawing.Color.Navy
+        Me.PrevInControlsChange.Location = New System.Drawing.Point(24, 72)
+        Me.PrevInControlsChange.Name = "PrevInControlsChange"
+        Me.PrevInControlsChange.Size = New System.Drawing.Size(72, 24)
+        Me.PrevInControlsChange.TabIndex = 26
+        Me.PrevInControlsChange.Text = "Change >>"
         '
         'lblCases
         '
@@ -810,22 +810,22 @@ Partial Class ReviewParms
         Me.panelPriorDistrns.Controls.Add(Me.lblBetaSpecInControls)
         Me.panelPriorDistrns.Controls.Add(Me.Label18)
         Me.panelPriorDistrns.Controls.Add(Me.lblSpecInControls)
-        Me.panelPriorDistrns.Controls.Add(Me.Button3)
+        Me.panelPriorDistrns.Controls.Add(Me.SurrogateInControlsChange)
         Me.panelPriorDistrns.Controls.Add(Me.lblBetaSensInControls)
         Me.panelPriorDistrns.Controls.Add(Me.Label5)
         Me.panelPriorDistrns.Controls.Add(Me.Label6)
         Me.panelPriorDistrns.Controls.Add(Me.Label7)
         Me.panelPriorDistrns.Controls.Add(Me.Label8)
-        Me.panelPriorDistrns.Controls.Add(Me.Button1)
+        Me.panelPriorDistrns.Controls.Add(Me.PrevInCasesChange)
         Me.panelPriorDistrns.Controls.Add(Me.Label20)
-        Me.panelPriorDistrns.Controls.Add(Me.Button2)
+        Me.panelPriorDistrns.Controls.Add(Me.SurrogateInCasesChange)
         Me.panelPriorDistrns.Controls.Add(Me.Label9)
         Me.panelPriorDistrns.Controls.Add(Me.Label19)
         Me.panelPriorDistrns.Controls.Add(Me.Label10)
         Me.panelPriorDistrns.Controls.Add(Me.Label11)
         Me.panelPriorDistrns.Controls.Add(Me.Label23)
         Me.panelPriorDistrns.Controls.Add(Me.Label12)
-        Me.panelPriorDistrns.Controls.Add(Me.Button4)
+        Me.panelPriorDistrns.Controls.Add(Me.PrevInControlsChange)
         Me.panelPriorDistrns.Controls.Add(Me.lblCases)
         Me.panelPriorDistrns.Controls.Add(Me.Label13)
         Me.panelPriorDistrns.Controls.Add(Me.Label17)
@@ -887,17 +887,17 @@ Partial Class ReviewParms
         Me.lblSpecInControls.Size = New System.Drawing.Size(392, 16)
         Me.lblSpecInControls.TabIndex = 50
         '
-        'Button3
+        'SurrogateInControlsChange
         '
-        Me.Button3.BackColor = System.Drawing.Color.PaleGoldenrod
-        Me.Button3.Cursor = System.Windows.Forms.Cursors.PanEast
-        Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button3.ForeColor = System.Drawing.Color.Navy
-        Me.Button3.Location = New System.Drawing.Point(32, 216)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(80, 32)
-        Me.Button3.TabIndex = 46
-        Me.Button3.Text = "Change >>"
+        Me.SurrogateInControlsChange.BackColor = System.Drawing.Color.PaleGoldenrod
+        Me.SurrogateInControlsChange.Cursor = System.Windows.Forms.Cursors.PanEast
+        Me.SurrogateInControlsChange.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SurrogateInControlsChange.ForeColor = System.Drawing.Color.Navy
+        Me.SurrogateInControlsChange.Location = New System.Drawing.Point(32, 216)
+        Me.SurrogateInControlsChange.Name = "SurrogateInControlsChange"
+        Me.SurrogateInControlsChange.Size = New System.Drawing.Size(80, 32)
+        Me.SurrogateInControlsChange.TabIndex = 46
+        Me.SurrogateInControlsChange.Text = "Change >>"
         '
         'lblBetaSensInControls
         '

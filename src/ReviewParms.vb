@@ -8,7 +8,7 @@ Public Class ReviewParms
     Public MyLabel(2) As Label
 
     Private Sub g_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles g.Click
-        changeparm = 3
+        changeparm = change.gvalues
         Me.DialogResult = DialogResult.OK
     End Sub
 
@@ -26,7 +26,7 @@ Public Class ReviewParms
     End Sub
 
     Private Sub ReviewParms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim i As String = String.Empty
+        Dim CriterionName As String = String.Empty
         ' Reset on every load. Run Now and Register close with OK but leave this at -1, so the
         ' caller tells "proceed" apart from "go back and edit" by this value, not by DialogResult.
         changeparm = -1
@@ -74,55 +74,55 @@ Public Class ReviewParms
 
         ' For each criterion, lblhpdf holds the fixed quantity and lblhpde the targeted one.
         ' Coverage criteria fix the length, and length criteria fix the coverage. An unlisted
-        ' criterion leaves i empty, so the heading reads " criterion" and both labels keep their
-        ' old text.
+        ' criterion leaves CriterionName empty, so the heading reads " criterion" and both labels
+        ' keep their old text.
         If userSelection = PgmOption.SSizeDetermination Then
             Select Case Problem.SSizeCriterion
                 Case "ACC"
-                    i = "Average coverage"
+                    CriterionName = "Average coverage"
                     lblhpdf.Text = "HPD fixed length: " & Problem.HPDLen
                     lblhpde.Text = "HPD average coverage: " & Problem.HPDCovg
                 Case "ALC"
-                    i = "Average length"
+                    CriterionName = "Average length"
                     lblhpde.Text = "HPD average length: " & Problem.HPDLen
                     lblhpdf.Text = "HPD fixed coverage: " & Problem.HPDCovg
                 Case "MWOC"
-                    i = "Modified worst outcome"
+                    CriterionName = "Modified worst outcome"
                     ' Mid keeps the first 4 characters of the percentage, e.g. HPDGamma 0.125
                     ' gives "12.5%-worst".
                     lblhpde.Text = RTrim(Mid(100 * Problem.HPDGamma, 1, 4)) & "%-worst HPD length: " & Problem.HPDLen
                     lblhpdf.Text = "HPD fixed coverage: " & Problem.HPDCovg
                 Case "MLC"
-                    i = "Median length"
+                    CriterionName = "Median length"
                     lblhpde.Text = "HPD median length: " & Problem.HPDLen
                     lblhpdf.Text = "HPD fixed coverage: " & Problem.HPDCovg
                 Case "MCC"
-                    i = "Median coverage"
+                    CriterionName = "Median coverage"
                     lblhpdf.Text = "HPD fixed length: " & Problem.HPDLen
                     lblhpde.Text = "HPD median coverage: " & Problem.HPDCovg
 
                 Case "UPPACC"
-                    i = "UPP Average coverage"
+                    CriterionName = "UPP Average coverage"
                     lblhpdf.Text = "HPD fixed length: " & Problem.HPDLen
                     lblhpde.Text = "HPD average coverage: " & Problem.HPDCovg
                 Case "UPPALC"
-                    i = "UPP Average length"
+                    CriterionName = "UPP Average length"
                     lblhpde.Text = "HPD average length: " & Problem.HPDLen
                     lblhpdf.Text = "HPD fixed coverage: " & Problem.HPDCovg
                 Case "UPPMWOC"
-                    i = "UPP Modified worst outcome"
+                    CriterionName = "UPP Modified worst outcome"
                     lblhpde.Text = RTrim(Mid(100 * Problem.HPDGamma, 1, 4)) & "%-worst HPD length: " & Problem.HPDLen
                     lblhpdf.Text = "HPD fixed coverage: " & Problem.HPDCovg
                 Case "UPPMLC"
-                    i = "UPP Median length"
+                    CriterionName = "UPP Median length"
                     lblhpde.Text = "HPD median length: " & Problem.HPDLen
                     lblhpdf.Text = "HPD fixed coverage: " & Problem.HPDCovg
                 Case "UPPMCC"
-                    i = "UPP Median coverage"
+                    CriterionName = "UPP Median coverage"
                     lblhpdf.Text = "HPD fixed length: " & Problem.HPDLen
                     lblhpde.Text = "HPD median coverage: " & Problem.HPDCovg
             End Select
-            lblhpdwhat.Text = i & " criterion"
+            lblhpdwhat.Text = CriterionName & " criterion"
         ElseIf userSelection = PgmOption.MySSizes Then
             lbl1.Text = "Sample Sizes and Outcome"
             lblhpdwhat.Text = "Estimate " & Outcome
@@ -187,18 +187,18 @@ Public Class ReviewParms
         Me.DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        changeparm = 1
+    Private Sub PrevInCasesChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrevInCasesChange.Click
+        changeparm = change.exposurePrevInCases
         Me.DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        changeparm = 2
+    Private Sub PrevInControlsChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrevInControlsChange.Click
+        changeparm = change.exposurePrevInControls
         Me.DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        changeparm = 6
+    Private Sub SurrogateInCasesChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SurrogateInCasesChange.Click
+        changeparm = change.SurrogateInCases
         Me.DialogResult = DialogResult.OK
     End Sub
 
@@ -221,8 +221,8 @@ Public Class ReviewParms
     End Function
 
 
-    Private Sub TechSSChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechChange.Click
-        changeparm = 8
+    Private Sub TechChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechChange.Click
+        changeparm = change.TechSSize
         Me.DialogResult = DialogResult.OK
     End Sub
 
@@ -265,7 +265,7 @@ Public Class ReviewParms
     End Sub
 
     Private Sub nbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nbutton.Click
-        changeparm = 5
+        changeparm = change.Nvalues
         Me.DialogResult = DialogResult.OK
     End Sub
 
@@ -273,8 +273,8 @@ Public Class ReviewParms
         System.Diagnostics.Process.Start(InstructionsManual)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        changeparm = 7
+    Private Sub SurrogateInControlsChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SurrogateInControlsChange.Click
+        changeparm = change.SurrogateInControls
         Me.DialogResult = DialogResult.OK
     End Sub
 
