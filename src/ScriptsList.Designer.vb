@@ -27,8 +27,8 @@ Partial Class ScriptsList
     Friend WithEvents DeleteAfterSubmission As System.Windows.Forms.CheckBox
     Friend WithEvents Sort As System.Windows.Forms.Button
     Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSortByEntryDate As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSortAlphabetically As System.Windows.Forms.MenuItem
     Friend WithEvents mscripts As System.Windows.Forms.Label
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents panel As System.Windows.Forms.Panel
@@ -48,8 +48,8 @@ Partial Class ScriptsList
         Me.View = New System.Windows.Forms.Button
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
         Me.MenuItem2 = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem
+        Me.mnuSortByEntryDate = New System.Windows.Forms.MenuItem
+        Me.mnuSortAlphabetically = New System.Windows.Forms.MenuItem
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
         Me.ViewInstructions = New System.Windows.Forms.MenuItem
         Me.DeleteAfterSubmission = New System.Windows.Forms.CheckBox
@@ -128,19 +128,19 @@ Partial Class ScriptsList
         'MenuItem2
         '
         Me.MenuItem2.Index = 0
-        Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem3, Me.MenuItem4})
+        Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuSortByEntryDate, Me.mnuSortAlphabetically})
         Me.MenuItem2.Text = "Sort"
         '
-        'MenuItem3
+        'mnuSortByEntryDate
         '
-        Me.MenuItem3.Checked = True
-        Me.MenuItem3.Index = 0
-        Me.MenuItem3.Text = "by date of entry"
+        Me.mnuSortByEntryDate.Checked = True
+        Me.mnuSortByEntryDate.Index = 0
+        Me.mnuSortByEntryDate.Text = "by date of entry"
         '
-        'MenuItem4
+        'mnuSortAlphabetically
         '
-        Me.MenuItem4.Index = 1
-        Me.MenuItem4.Text = "in alphabetical order"
+        Me.mnuSortAlphabetically.Index = 1
+        Me.mnuSortAlphabetically.Text = "in alphabetical order"
         '
         'MenuItem1
         '

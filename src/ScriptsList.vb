@@ -34,7 +34,7 @@ Public Class ScriptsList
         'load script names
         ReadScriptsList()
 
-        mscripts.Text = nscripts & " scripts"
+        mscripts.Text = nScripts & " scripts"
 
         ListScripts()
     End Sub
@@ -49,7 +49,7 @@ Public Class ScriptsList
             ListScripts()
             FirstLoad = False
 
-            mscripts.Text = nscripts & " scripts"
+            mscripts.Text = nScripts & " scripts"
         End If
     End Sub
 
@@ -62,9 +62,9 @@ Public Class ScriptsList
         Dim n As Integer
 
         ScriptsListBox.Items.Clear()
-        For n = 0 To nscripts - 1
+        For n = 0 To nScripts - 1
             ScriptsListBox.Items.Add(script(scriptindex(n)).lbl)
-            If script(scriptindex(n)).selected = True Then ScriptsListBox.SetSelected(n, True)
+            If script(scriptindex(n)).selected Then ScriptsListBox.SetSelected(n, True)
         Next
     End Sub
 
@@ -79,7 +79,7 @@ Public Class ScriptsList
 
         ' Sets SuccessfulOutputfileLocationConfirmation, so it must run before the flag is read.
         ConfirmOutputfileLocation()
-        If SuccessfulOutputfileLocationConfirmation = True Then
+        If SuccessfulOutputfileLocationConfirmation Then
             ' Closes the dialog only when every overwrite was confirmed or redirected. Otherwise
             ' the dialog stays open so the user can press Run again.
             DialogResult = DialogResult.OK
@@ -94,7 +94,7 @@ Public Class ScriptsList
 
     Private Sub SelectAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SelectAll.Click
         Dim s As Integer
-        For s = 0 To nscripts - 1
+        For s = 0 To nScripts - 1
             ScriptsListBox.SetSelected(s, True)
         Next
     End Sub
@@ -126,19 +126,19 @@ Public Class ScriptsList
         ' Saves the selection before the order changes, because ListScripts rebuilds the list from
         ' the flags.
         RegisterSelectedScripts()
-        ' Flipping the sign records the new direction. MenuItem4 reads it when it re-sorts
-        ' alphabetically.
+        ' Flipping the sign records the new direction. mnuSortAlphabetically reads it when it
+        ' re-sorts alphabetically.
         ScriptsOrder(SortKey) *= -1
         System.Array.Reverse(scriptindex)
         ListScripts()
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItem3.Click
+    Private Sub mnuSortByEntryDate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSortByEntryDate.Click
 
         If SortKey <> 1 Then
 
-            MenuItem3.Checked = True
-            MenuItem4.Checked = False
+            mnuSortByEntryDate.Checked = True
+            mnuSortAlphabetically.Checked = False
             SortKey = 1
 
             RegisterSelectedScripts()
@@ -147,29 +147,29 @@ Public Class ScriptsList
         End If
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItem4.Click
+    Private Sub mnuSortAlphabetically_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSortAlphabetically.Click
 
-        ' Sized before the SortKey test. With nscripts = 0 this gives an empty array.
-        Dim lbl(nscripts - 1) As String
+        ' Sized before the SortKey test. With nScripts = 0 this gives an empty array.
+        Dim lbl(nScripts - 1) As String
 
         If SortKey <> 0 Then
 
-            MenuItem3.Checked = False
-            MenuItem4.Checked = True
+            mnuSortByEntryDate.Checked = False
+            mnuSortAlphabetically.Checked = True
             SortKey = 0
 
             RegisterSelectedScripts()
 
             Dim s, s2 As Integer
-            Dim indexed(nscripts - 1) As Boolean
-            For s = 0 To nscripts - 1
+            Dim indexed(nScripts - 1) As Boolean
+            For s = 0 To nScripts - 1
                 ' Labels are compared lower-cased, so "b" and "B" sort the same; the indexed flags
                 ' give such scripts distinct slots.
                 lbl(s) = script(s).lbl.ToLower
             Next
             System.Array.Sort(lbl)
-            For s = 0 To nscripts - 1
-                For s2 = 0 To nscripts - 1
+            For s = 0 To nScripts - 1
+                For s2 = 0 To nScripts - 1
                     If script(s2).lbl.ToLower = lbl(s) And Not indexed(s2) Then
                         scriptindex(s) = s2
                         indexed(s2) = True
@@ -185,7 +185,7 @@ Public Class ScriptsList
 
     Private Sub RegisterSelectedScripts()
         Dim s As Integer
-        For s = 0 To nscripts - 1
+        For s = 0 To nScripts - 1
             script(s).selected = False
         Next
         For Each s In ScriptsListBox.SelectedIndices
@@ -200,7 +200,6 @@ Public Class ScriptsList
         Dim nFilesOverwritten As Integer = 0
         Dim msg As String
         Dim mr As MsgBoxResult
-        Dim v As Boolean
         Dim s As Integer
 
         ' Stays True unless the user declines an overwrite and then cancels the save dialog.
@@ -210,10 +209,9 @@ Public Class ScriptsList
             s = scriptindex(k)
             script(s).AskOverwritePermission = False
             If IO.File.Exists(script(s).HtmlOutfile) Then
-                v = IsTemplate(script(s).HtmlOutfile)
                 ' An existing file counts as an overwrite only when IsTemplate returns False for
                 ' it.
-                If v = False Then script(s).AskOverwritePermission = True : nFilesOverwritten += 1
+                If Not IsTemplate(script(s).HtmlOutfile) Then script(s).AskOverwritePermission = True : nFilesOverwritten += 1
             End If
         Next
 

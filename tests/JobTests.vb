@@ -276,7 +276,7 @@ Public Class JobTests
         Dim list As New ScriptsList
         list.Show()
         SELLENOR.script(SELLENOR.scriptindex(0)).lbl = "ALPHA"
-        list.MenuItem4.PerformClick()
+        list.mnuSortAlphabetically.PerformClick()
         Assert.Equal({"ALPHA", "Alpha", "Nameless script (" & nameless + 1 & ")"}, list.ScriptsListBox.Items.Cast(Of String).OrderBy(Function(l) l, StringComparer.Ordinal))
         list.ScriptsListBox.SetSelected(0, True)
         list.Run.PerformClick()
