@@ -22,8 +22,8 @@ Partial Class Prevalence
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents proceed As System.Windows.Forms.Button
     Friend WithEvents momentstoparms As System.Windows.Forms.Button
-    Friend WithEvents lblPreviousDiseases As System.Windows.Forms.Label
-    Friend WithEvents lbldiseaselabel As System.Windows.Forms.Label
+    Friend WithEvents lblPreviousExposures As System.Windows.Forms.Label
+    Friend WithEvents lblExposureLabel As System.Windows.Forms.Label
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
     Friend WithEvents ViewInstructions As System.Windows.Forms.MenuItem
@@ -38,7 +38,7 @@ Partial Class Prevalence
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Prevalence))
         Me.ExposureLabel = New System.Windows.Forms.TextBox
-        Me.lbldiseaselabel = New System.Windows.Forms.Label
+        Me.lblExposureLabel = New System.Windows.Forms.Label
         Me.momentstoparms = New System.Windows.Forms.Button
         Me.Label3 = New System.Windows.Forms.Label
         Me.beta = New System.Windows.Forms.TextBox
@@ -47,7 +47,7 @@ Partial Class Prevalence
         Me.Label1 = New System.Windows.Forms.Label
         Me.proceed = New System.Windows.Forms.Button
         Me.PreviousExposures = New System.Windows.Forms.ListBox
-        Me.lblPreviousDiseases = New System.Windows.Forms.Label
+        Me.lblPreviousExposures = New System.Windows.Forms.Label
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
         Me.mnuPreviousLabels = New System.Windows.Forms.MenuItem
         Me.mnuPreviousLabelsShow = New System.Windows.Forms.MenuItem
@@ -67,14 +67,14 @@ Partial Class Prevalence
         Me.ExposureLabel.TabIndex = 3
         Me.ExposureLabel.Text = ""
         '
-        'lbldiseaselabel
+        'lblExposureLabel
         '
-        Me.lbldiseaselabel.ForeColor = System.Drawing.Color.Navy
-        Me.lbldiseaselabel.Location = New System.Drawing.Point(32, 104)
-        Me.lbldiseaselabel.Name = "lbldiseaselabel"
-        Me.lbldiseaselabel.Size = New System.Drawing.Size(144, 24)
-        Me.lbldiseaselabel.TabIndex = 6
-        Me.lbldiseaselabel.Text = "Distribution label (optional)"
+        Me.lblExposureLabel.ForeColor = System.Drawing.Color.Navy
+        Me.lblExposureLabel.Location = New System.Drawing.Point(32, 104)
+        Me.lblExposureLabel.Name = "lblExposureLabel"
+        Me.lblExposureLabel.Size = New System.Drawing.Size(144, 24)
+        Me.lblExposureLabel.TabIndex = 6
+        Me.lblExposureLabel.Text = "Distribution label (optional)"
         '
         'momentstoparms
         '
@@ -154,15 +154,15 @@ Partial Class Prevalence
         Me.PreviousExposures.TabStop = False
         Me.PreviousExposures.Visible = False
         '
-        'lblPreviousDiseases
+        'lblPreviousExposures
         '
-        Me.lblPreviousDiseases.ForeColor = System.Drawing.Color.Navy
-        Me.lblPreviousDiseases.Location = New System.Drawing.Point(32, 168)
-        Me.lblPreviousDiseases.Name = "lblPreviousDiseases"
-        Me.lblPreviousDiseases.Size = New System.Drawing.Size(256, 16)
-        Me.lblPreviousDiseases.TabIndex = 3
-        Me.lblPreviousDiseases.Text = "Previous exposures studied:"
-        Me.lblPreviousDiseases.Visible = False
+        Me.lblPreviousExposures.ForeColor = System.Drawing.Color.Navy
+        Me.lblPreviousExposures.Location = New System.Drawing.Point(32, 168)
+        Me.lblPreviousExposures.Name = "lblPreviousExposures"
+        Me.lblPreviousExposures.Size = New System.Drawing.Size(256, 16)
+        Me.lblPreviousExposures.TabIndex = 3
+        Me.lblPreviousExposures.Text = "Previous exposures studied:"
+        Me.lblPreviousExposures.Visible = False
         '
         'MainMenu1
         '
@@ -200,12 +200,12 @@ Partial Class Prevalence
         '
         Me.Panel1.BackColor = System.Drawing.Color.OldLace
         Me.Panel1.Controls.Add(Me.headerLbl)
-        Me.Panel1.Controls.Add(Me.lblPreviousDiseases)
+        Me.Panel1.Controls.Add(Me.lblPreviousExposures)
         Me.Panel1.Controls.Add(Me.PreviousExposures)
         Me.Panel1.Controls.Add(Me.beta)
         Me.Panel1.Controls.Add(Me.ExposureLabel)
         Me.Panel1.Controls.Add(Me.alpha)
-        Me.Panel1.Controls.Add(Me.lbldiseaselabel)
+        Me.Panel1.Controls.Add(Me.lblExposureLabel)
         Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.momentstoparms)
         Me.Panel1.Controls.Add(Me.Label1)

@@ -199,8 +199,8 @@ Public Class Prevalence
         If FirstLoad Then
             FirstLoad = False
             ReDim PreviousExposure(max.n.previous)
-            menuPreviousLabels(1) = mnuPreviousLabelsShow
-            menuPreviousLabels(0) = mnuPreviousLabelsHide
+            menuPreviousLabels(MyView.Show) = mnuPreviousLabelsShow
+            menuPreviousLabels(MyView.Hide) = mnuPreviousLabelsHide
             If RevisitingProblem Then
                 DefinedThroughMoments = Problem.prev.pop(popno).DefinedThroughMoments
                 ExposureLabel.Text = "" & Problem.prev.pop(popno).label
@@ -221,7 +221,7 @@ Public Class Prevalence
             If IO.File.Exists(PrevFile) Then
                 AnyPreviousDistrn = True
                 PreviousExposures.Items.Clear()
-                lblPreviousDiseases.Visible = True
+                lblPreviousExposures.Visible = True
                 PreviousExposures.Visible = True
                 FileOpen(1, PrevFile, OpenMode.Input)
                 ' The first line of the file is read and discarded. After that, each record takes
@@ -268,7 +268,7 @@ Public Class Prevalence
         End If
     End Sub
 
-    Private Sub PreviousDiseases_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousExposures.SelectedIndexChanged
+    Private Sub PreviousExposures_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviousExposures.SelectedIndexChanged
         ' List items are inserted at the top as the file is read, so the list runs in reverse file
         ' order. The entry index is card minus the selected row. With card = 4, row 0 is entry 4,
         ' the last one read.
@@ -303,7 +303,7 @@ Public Class Prevalence
         System.Diagnostics.Process.Start(InstructionsManual)
     End Sub
 
-    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreviousLabelsShow.Click
+    Private Sub mnuPreviousLabelsShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreviousLabelsShow.Click
         PreviousLabelsAction(MyView.Show)
     End Sub
 
@@ -311,14 +311,14 @@ Public Class Prevalence
         PreviousLabelsAction(MyView.Hide)
     End Sub
 
-    Private Sub PreviousLabelsAction(ByVal action)
+    Private Sub PreviousLabelsAction(ByVal action As MyView)
         Dim ShowLabel As Boolean = (action = MyView.Show)
         ' menuPreviousLabels is indexed by the action value, with 1 the Show item and 0 the Hide
         ' item, so 1 - action is the other item. MyView.Show and MyView.Hide must have those
         ' values.
         menuPreviousLabels(action).Checked = True
         menuPreviousLabels(1 - action).Checked = False
-        lblPreviousDiseases.Visible = ShowLabel : PreviousExposures.Visible = ShowLabel
+        lblPreviousExposures.Visible = ShowLabel : PreviousExposures.Visible = ShowLabel
     End Sub
 
 End Class

@@ -9,9 +9,9 @@ Public Class Surrogate
     Public card(2) As Integer
     Public pop As Integer
     ''' <summary>
-    ''' Indexed as (group, record). It is sized once in Test_Load.
+    ''' Indexed as (group, record). It is sized once in Surrogate_Load.
     ''' </summary>
-    Public PreviousSurrogate(,) As d
+    Public PreviousSurrogate(,) As DiagnosticTest
     ''' <summary>
     ''' When True, the group's mu/sigma are the definition and its alpha/beta boxes are derived from
     ''' them.
@@ -38,7 +38,7 @@ Public Class Surrogate
         Public sigma As String
         Public DefinedThroughMoments As Boolean
     End Structure
-    Public Structure d
+    Public Structure DiagnosticTest
         Public sens As BetaParms
         Public spec As BetaParms
         Public label As String
@@ -62,12 +62,11 @@ Public Class Surrogate
 
     End Sub
 
-    Private Sub Test_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Surrogate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Starts at -1 so the first pass of the loop fills record 0.
-        Dim AnyPreviousSurrogates As Integer = -1
+        Dim AnEntry As Integer = -1
         Dim DataItems(9) As String
         Dim AnyLine As String
-        Dim Parms(2) As Double
 
         ' Fields are set up only on the first load of this instance. The ReDim clears every
         ' earlier record for both groups.
@@ -76,8 +75,8 @@ Public Class Surrogate
             FirstLoad = False
             ' The slot index matches the MyView value passed to PreviousLabelsAction: 1 holds Show
             ' and 0 holds Hide.
-            menuPreviousLabels(1) = mnuPreviousLabelsShow
-            menuPreviousLabels(0) = mnuPreviousLabelsHide
+            menuPreviousLabels(MyView.Show) = mnuPreviousLabelsShow
+            menuPreviousLabels(MyView.Hide) = mnuPreviousLabelsHide
             ' pop 0 is the control group. Only that group gets the "same as cases" check box.
             If pop = 0 Then lblGroup.Text = "in control population"
             SameSensSpec.Visible = (pop = 0)
@@ -131,52 +130,52 @@ Public Class Surrogate
                 ' label line followed by one data line.
                 AnyLine = LineInput(5)
                 Do
-                    AnyPreviousSurrogates = AnyPreviousSurrogates + 1
-                    PreviousSurrogate(pop, AnyPreviousSurrogates).label = LineInput(5)
+                    AnEntry = AnEntry + 1
+                    PreviousSurrogate(pop, AnEntry).label = LineInput(5)
                     ' Data fields: 0 is the sensitivity flag, 1 and 2 are alpha/beta or mu/sigma,
                     ' 3 is the specificity flag, 4 and 5 are the matching specificity pair.
                     DataItems = MySplit(LineInput(5))
                     If DataItems(0).Length > 0 Then
                         ' Inserting at the top puts the list in reverse file order, so the newest
                         ' record shows first.
-                        PreviousSurrogatesListBox.Items.Insert(0, PreviousSurrogate(pop, AnyPreviousSurrogates).label)
+                        PreviousSurrogatesListBox.Items.Insert(0, PreviousSurrogate(pop, AnEntry).label)
                         ' card(pop) ends as the index of the last record that had data. The
                         ' selection handler maps list positions back through it.
-                        card(pop) = AnyPreviousSurrogates
+                        card(pop) = AnEntry
 
                         ' The text field is converted implicitly to Boolean.
-                        PreviousSurrogate(pop, AnyPreviousSurrogates).sens.DefinedThroughMoments = DataItems(0)
+                        PreviousSurrogate(pop, AnEntry).sens.DefinedThroughMoments = DataItems(0)
 
-                        If Not PreviousSurrogate(pop, AnyPreviousSurrogates).sens.DefinedThroughMoments Then
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).sens.alpha = DecimalStr(DataItems(1), True)
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).sens.beta = DecimalStr(DataItems(2), True)
+                        If Not PreviousSurrogate(pop, AnEntry).sens.DefinedThroughMoments Then
+                            PreviousSurrogate(pop, AnEntry).sens.alpha = DecimalStr(DataItems(1), True)
+                            PreviousSurrogate(pop, AnEntry).sens.beta = DecimalStr(DataItems(2), True)
                         Else
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).sens.mu = DecimalStr(DataItems(1), True)
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).sens.sigma = DecimalStr(DataItems(2), True)
+                            PreviousSurrogate(pop, AnEntry).sens.mu = DecimalStr(DataItems(1), True)
+                            PreviousSurrogate(pop, AnEntry).sens.sigma = DecimalStr(DataItems(2), True)
                             ' Records defined through moments also get alpha and beta, derived
                             ' from mu and sigma.
-                            ComputeBetaParms(PreviousSurrogate(pop, AnyPreviousSurrogates).sens.alpha, _
-                                PreviousSurrogate(pop, AnyPreviousSurrogates).sens.beta, _
-                                PreviousSurrogate(pop, AnyPreviousSurrogates).sens.mu, _
-                                PreviousSurrogate(pop, AnyPreviousSurrogates).sens.sigma)
+                            ComputeBetaParms(PreviousSurrogate(pop, AnEntry).sens.alpha, _
+                                PreviousSurrogate(pop, AnEntry).sens.beta, _
+                                PreviousSurrogate(pop, AnEntry).sens.mu, _
+                                PreviousSurrogate(pop, AnEntry).sens.sigma)
                         End If
 
-                        PreviousSurrogate(pop, AnyPreviousSurrogates).spec.DefinedThroughMoments = DataItems(3)
+                        PreviousSurrogate(pop, AnEntry).spec.DefinedThroughMoments = DataItems(3)
 
-                        If Not PreviousSurrogate(pop, AnyPreviousSurrogates).spec.DefinedThroughMoments Then
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).spec.alpha = DecimalStr(DataItems(4), True)
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).spec.beta = DecimalStr(DataItems(5), True)
+                        If Not PreviousSurrogate(pop, AnEntry).spec.DefinedThroughMoments Then
+                            PreviousSurrogate(pop, AnEntry).spec.alpha = DecimalStr(DataItems(4), True)
+                            PreviousSurrogate(pop, AnEntry).spec.beta = DecimalStr(DataItems(5), True)
                         Else
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).spec.mu = DecimalStr(DataItems(4), True)
-                            PreviousSurrogate(pop, AnyPreviousSurrogates).spec.sigma = DecimalStr(DataItems(5), True)
-                            ComputeBetaParms(PreviousSurrogate(pop, AnyPreviousSurrogates).spec.alpha, _
-                                PreviousSurrogate(pop, AnyPreviousSurrogates).spec.beta, _
-                                PreviousSurrogate(pop, AnyPreviousSurrogates).spec.mu, _
-                                PreviousSurrogate(pop, AnyPreviousSurrogates).spec.sigma)
+                            PreviousSurrogate(pop, AnEntry).spec.mu = DecimalStr(DataItems(4), True)
+                            PreviousSurrogate(pop, AnEntry).spec.sigma = DecimalStr(DataItems(5), True)
+                            ComputeBetaParms(PreviousSurrogate(pop, AnEntry).spec.alpha, _
+                                PreviousSurrogate(pop, AnEntry).spec.beta, _
+                                PreviousSurrogate(pop, AnEntry).spec.mu, _
+                                PreviousSurrogate(pop, AnEntry).spec.sigma)
                         End If
 
                     Else
-                        AnyPreviousSurrogates = AnyPreviousSurrogates - 1
+                        AnEntry = AnEntry - 1
                     End If
 
                 Loop While Not (EOF(5))
@@ -394,7 +393,7 @@ Public Class Surrogate
             Problem.Surrogate(pop).label = SurrogateLabel.Text
             Problem.Surrogate(pop).sens.DefinedThroughMoments = sDefinedThroughMoments
             ' Only the pair the user defined is stored. Moments are kept rather than the derived
-            ' alpha/beta, so Test_Load recomputes alpha/beta when the problem is revisited.
+            ' alpha/beta, so Surrogate_Load recomputes alpha/beta when the problem is revisited.
             If sDefinedThroughMoments Then
                 Problem.Surrogate(pop).sens.mu = SensMu
                 Problem.Surrogate(pop).sens.sigma = SensSigma
@@ -430,7 +429,7 @@ Public Class Surrogate
     ''' The list is in reverse order of the records, so position i maps to record card(pop) - i.
     ''' Example: with card(pop) = 3, position 0 is record 3.
     ''' </summary>
-    Private Sub PreviousTests_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousSurrogatesListBox.SelectedIndexChanged
+    Private Sub PreviousSurrogatesListBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousSurrogatesListBox.SelectedIndexChanged
         sDefinedThroughMoments = PreviousSurrogate(pop, card(pop) - PreviousSurrogatesListBox.SelectedIndex).sens.DefinedThroughMoments
         If sDefinedThroughMoments Then
             SensMu = DecimalStr(PreviousSurrogate(pop, card(pop) - PreviousSurrogatesListBox.SelectedIndex).sens.mu, True)
@@ -508,7 +507,7 @@ Public Class Surrogate
         PreviousLabelsAction(MyView.Show)
     End Sub
 
-    Private Sub mnuPreviousLabelsHIde_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPreviousLabelsHide.Click
+    Private Sub mnuPreviousLabelsHide_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPreviousLabelsHide.Click
         PreviousLabelsAction(MyView.Hide)
     End Sub
 
@@ -516,10 +515,10 @@ Public Class Surrogate
     ''' action holds a MyView value and indexes menuPreviousLabels directly. The other slot is 1 -
     ''' action, so only two values are valid.
     ''' </summary>
-    Private Sub PreviousLabelsAction(ByVal action As Object)
+    Private Sub PreviousLabelsAction(ByVal action As MyView)
         Dim ShowingPrev As Boolean = (action = MyView.Show)
 
-        menuPreviousLabels(CType(action, Integer)).Checked = True
+        menuPreviousLabels(action).Checked = True
         menuPreviousLabels(1 - action).Checked = False
         lblPreviousSurrogates.Visible = ShowingPrev
         PreviousSurrogatesListBox.Visible = ShowingPrev
