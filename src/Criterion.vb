@@ -81,7 +81,7 @@ Public Class Criterion
     ''' <summary>
     ''' This runs on every keystroke, not only on leaving the box.
     ''' </summary>
-    Private Sub hpdgamma_lostfocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hpdgamma.TextChanged
+    Private Sub hpdgamma_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hpdgamma.TextChanged
 
         Dim value As Double
         Dim entry As String = hpdgamma.Text.Trim()

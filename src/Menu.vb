@@ -12,7 +12,7 @@ Public Class Menu
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles www.LinkClicked
+    Private Sub www_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles www.LinkClicked
         Process.Start("http://www.bayes-software.example/epidemiology")
     End Sub
 

@@ -188,13 +188,13 @@ ConclusionPart:
         If avgcovg.Checked Then DefineFixedParm()
     End Sub
 
-    Private Sub mwocfcovg_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorstLen.CheckedChanged
+    Private Sub WorstLen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorstLen.CheckedChanged
         If WorstLen.Checked Then DefineFixedParm()
         ' Runs on uncheck too, so the percentage box hides when another option is picked.
         WorstLenGamma.Visible = WorstLen.Checked
     End Sub
 
-    Private Sub mwocflen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorstCovg.CheckedChanged
+    Private Sub WorstCovg_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorstCovg.CheckedChanged
         If WorstCovg.Checked Then DefineFixedParm()
         WorstCovgGamma.Visible = WorstCovg.Checked
     End Sub

@@ -15,7 +15,7 @@ Partial Public Class ProblemLabel
 
     End Sub
 
-    Private Sub proceed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ok.Click
+    Private Sub ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ok.Click
         ThisProblemLabel = "" & Me.lbl.Text
         ' Trim, then collapse inner whitespace runs to one space, e.g. "  a \t b " becomes "a b".
         ThisProblemLabel = Regex.Replace(ThisProblemLabel.Trim, "\s+", " ")

@@ -46,7 +46,7 @@ Public Class SettingPaths
     ''' <summary>
     ''' Without an effect other than None, no drop reaches DragDrop; only file drops get one.
     ''' </summary>
-    Private Sub MyLabel_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles RBrowse.DragEnter, WinBugsBrowse.DragEnter
+    Private Sub Browse_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles RBrowse.DragEnter, WinBugsBrowse.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
         End If

@@ -21,7 +21,7 @@ Partial Public Class ViewOutputFiles
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
-	Private Sub MainOutputFile_LinkClicked_1(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles MainOutputFile.LinkClicked
+	Private Sub MainOutputFile_LinkClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles MainOutputFile.LinkClicked
         ' The link text itself is the path handed to the shell, so it must hold a complete file
         ' name.
         System.Diagnostics.Process.Start(MainOutputFile.Text)

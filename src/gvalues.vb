@@ -18,7 +18,7 @@ Public Class gvalues
     Private ndigits As Integer = 2
     Public FirstLoad As Boolean = True
 
-    Private Sub gbox_New( _
+    Private Sub gbox_TextChanged( _
         ByVal sender As System.Object, _
         ByVal e As System.EventArgs _
         ) _

@@ -31,7 +31,7 @@ Partial Public Class nvalues
     ''' </summary>
     Dim wLocked As Integer = -1
     Dim NAvailableSSizes As Integer
-    Private Sub nbox_New(ByVal sender As Object, ByVal e As System.EventArgs) Handles nbox.TextChanged
+    Private Sub nbox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nbox.TextChanged
         acceptnewnvalue.Visible = True
     End Sub
 
@@ -258,7 +258,7 @@ Partial Public Class nvalues
         Dim By As Double
         Dim msg As String = String.Empty
         Dim equallySpaced As Boolean
-        Dim CurrValue, AccceptedValueFound As Double
+        Dim CurrValue, SequenceValue As Double
         Dim AcceptedValues, SampleSizesInSequence As Integer
         SampleSizesInSequence = 0
         AcceptedValues = 0
@@ -351,9 +351,9 @@ Partial Public Class nvalues
                 CurrValue = l1
                 For i = 1 To Len
                     SampleSizesInSequence += 1
-                    AccceptedValueFound = IIf(equallySpaced, Math.Exp(CurrValue), CurrValue)
-                    If AccceptedValueFound >= 0 And nGivenN < max.n.len - 1 Then
-                        nfound = CInt(Math.Round(AccceptedValueFound))
+                    SequenceValue = IIf(equallySpaced, Math.Exp(CurrValue), CurrValue)
+                    If SequenceValue >= 0 And nGivenN < max.n.len - 1 Then
+                        nfound = CInt(Math.Round(SequenceValue))
                         NValidate(nfound)
                         AcceptedValues += 1
                     End If
