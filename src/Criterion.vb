@@ -87,10 +87,10 @@ Public Class Criterion
         Dim entry As String = hpdgamma.Text.Trim()
 
         If IsNumeric(entry) Then
-            value = CDbl(IIf(entry.Length > 0, CDbl(entry), 0))
+            value = CDbl(entry)
             ' Takes the first four characters of 100*value: 0.95 gives "95%", 0.975 gives "97.5%",
             ' 0.9999 gives "99.9%".
-            lbllen00.Text = RTrim(CStr(Mid(CStr(100 * value), 1, 4))) & "%"
+            lbllen00.Text = RTrim(Mid(CStr(100 * value), 1, 4)) & "%"
         ElseIf entry.Length > 0 Then
             ' And binds tighter than Or. A lone decimal separator for the current style is
             ' accepted without a message, since the user is still typing.
@@ -237,7 +237,7 @@ Public Class Criterion
             SELLENOR.Problem.HPDCovg = SELLENOR.WithLeadingZero(hpdcovg.Text)
 
             ' For example, "UPPMWOC" with UPP checked, or "MWOC" without it.
-            SELLENOR.Problem.SSizeCriterion = CStr(IIf(UPP.Checked, "UPP", String.Empty) & criterion)
+            SELLENOR.Problem.SSizeCriterion = IIf(UPP.Checked, "UPP", String.Empty) & criterion
 
 
             ' CovgIsFixed is set again here to match the criterion that is saved.
@@ -260,7 +260,7 @@ Public Class Criterion
 
                     ' Uses the same four-character truncation as the label: 0.95 gives "95%-worst
                     ' HPD length".
-                    SELLENOR.Outcome = RTrim(CStr(Mid(CStr(100 * CDbl(hpdgamma.Text)), 1, 4))) & "%-worst HPD length"
+                    SELLENOR.Outcome = RTrim(Mid(CStr(100 * CDbl(hpdgamma.Text)), 1, 4)) & "%-worst HPD length"
                     SELLENOR.CovgIsFixed = True
                     SELLENOR.Problem.HPDGamma = SELLENOR.WithLeadingZero(hpdgamma.Text)
 

@@ -18,7 +18,7 @@ Partial Public Class Moments2Parms
 
         If AnyChange Then
             If IsNumeric(mu.Text) And IsNumeric(sigma.Text) Then
-                If ForbiddenDecimalCharacter(mu.Text, sigma.Text) = True Then
+                If ForbiddenDecimalCharacter(mu.Text, sigma.Text) Then
                     MsgBox(AnyCommaInNumericEntryMsg, MsgBoxStyle.Exclamation, "Ambiguous values") : Exit Sub
                 Else
                     dmu = CDbl(mu.Text) : dsigma = CDbl(sigma.Text)
@@ -74,7 +74,7 @@ Partial Public Class Moments2Parms
         End If
         ' Setting the boxes above fires TextChanged, which sets AnyChange and shows lblClear, so
         ' both are reset here. AnyChange is kept only when earlier raw entries were restored.
-        AnyChange = False : If flag Then AnyChange = True
+        AnyChange = flag
         lblClear.Visible = False
     End Sub
 

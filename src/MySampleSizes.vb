@@ -98,34 +98,34 @@ ConclusionPart:
         If OK Then
             If avglen.Checked Then
                 SELLENOR.Outcome = "average length"
-                ' An empty HPDgamma marks an average criterion and 0.5 a median one; the Load
+                ' An empty HPDGamma marks an average criterion and 0.5 a median one; the Load
                 ' handler relies on this to restore the choice.
-                Problem.HPDgamma = String.Empty
+                Problem.HPDGamma = String.Empty
             ElseIf medlen.Checked Then
                 SELLENOR.Outcome = "median length"
-                Problem.HPDgamma = 0.5
+                Problem.HPDGamma = 0.5
             ElseIf avgcovg.Checked Then
                 SELLENOR.Outcome = "average coverage"
-                Problem.HPDgamma = String.Empty
+                Problem.HPDGamma = String.Empty
             ElseIf medcovg.Checked Then
                 SELLENOR.Outcome = "median coverage"
-                Problem.HPDgamma = 0.5
+                Problem.HPDGamma = 0.5
             ElseIf WorstCovg.Checked Or WorstLen.Checked Then
                 HPDtarget = CDbl(IIf(CovgIsFixed, WorstLenGamma.Text, WorstCovgGamma.Text))
-                Problem.HPDgamma = HPDtarget / 100
+                Problem.HPDGamma = HPDtarget / 100
 
                 ' Mid keeps the first four characters of the number, e.g. 97.55 gives "97.5%-worst
                 ' length".
                 SELLENOR.Outcome = RTrim(Mid(HPDtarget, 1, 4)) & "%-worst " & IIf(CovgIsFixed, "length", "coverage")
             End If
             ' Only the fixed quantity is written; the other field keeps whatever it held before.
-            If CovgIsFixed Then Problem.HPDcovg = WithLeadingZero(Target.Text) Else Problem.HPDlen = WithLeadingZero(Target.Text)
-            ' For the worst options this replaces the HPDgamma set above. It is stored as a
+            If CovgIsFixed Then Problem.HPDCovg = WithLeadingZero(Target.Text) Else Problem.HPDLen = WithLeadingZero(Target.Text)
+            ' For the worst options this replaces the HPDGamma set above. It is stored as a
             ' fraction: 95 becomes 0.95.
             If WorstCovg.Checked Then
-                Problem.HPDgamma = Multiplied(WorstCovgGamma.Text, 0.01)
+                Problem.HPDGamma = Multiplied(WorstCovgGamma.Text, 0.01)
             ElseIf WorstLen.Checked Then
-                Problem.HPDgamma = Multiplied(WorstLenGamma.Text, 0.01)
+                Problem.HPDGamma = Multiplied(WorstLenGamma.Text, 0.01)
             End If
             ' DialogResult is set only on valid input, so a rejected entry leaves the dialog open.
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -134,7 +134,7 @@ ConclusionPart:
 
     Private Sub MySampleSizes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim value As Double
-        Dim HPDgamma As Boolean = DefinedStr(Problem.HPDgamma)
+        Dim GammaIsDefined As Boolean = DefinedStr(Problem.HPDGamma)
 
         ' The choices are restored only on the first load, so later loads keep what the user last
         ' entered.
@@ -143,31 +143,31 @@ ConclusionPart:
             If RevisitingProblem Then
                 ' Gamma 0.5 restores a median option. Any other defined value is a worst fraction
                 ' shown back as a percentage, e.g. 0.9 becomes 90.
-                If HPDgamma Then value = CDbl(Problem.HPDgamma)
+                If GammaIsDefined Then value = CDbl(Problem.HPDGamma)
                 If CovgIsFixed Then
-                    If HPDgamma Then
+                    If GammaIsDefined Then
                         If value = 0.5 Then
                             medlen.Checked = True
                         Else
                             WorstLen.Checked = True
-                            WorstLenGamma.Text = DecimalStr(Multiplied(Problem.HPDgamma, 100), True)
+                            WorstLenGamma.Text = DecimalStr(Multiplied(Problem.HPDGamma, 100), True)
                         End If
                     Else
                         avglen.Checked = True
                     End If
                 Else
-                    If HPDgamma Then
+                    If GammaIsDefined Then
                         If value = 0.5 Then
                             medcovg.Checked = True
                         Else
                             WorstCovg.Checked = True
-                            WorstCovgGamma.Text = DecimalStr(Multiplied(Problem.HPDgamma, 100), True)
+                            WorstCovgGamma.Text = DecimalStr(Multiplied(Problem.HPDGamma, 100), True)
                         End If
                     Else
                         avgcovg.Checked = True
                     End If
                 End If
-                Target.Text = IIf(CovgIsFixed, Problem.HPDcovg, Problem.HPDlen)
+                Target.Text = IIf(CovgIsFixed, Problem.HPDCovg, Problem.HPDLen)
             Else
                 ' A new problem starts with coverage fixed, matching the default avglen selection.
                 CovgIsFixed = True

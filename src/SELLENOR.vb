@@ -1038,9 +1038,9 @@ Module SELLENOR
                         ElseIf keyword = key.SAVEODC Then
                             TempProblem.SaveODC = CType(ParmValue(aline), Boolean)
                         ElseIf keyword = key.SURROGATELABEL(1) Then
-                            TempProblem.Surrogate(1).label = CStr(ParmValue(aline, False))
+                            TempProblem.Surrogate(1).label = ParmValue(aline, False)
                         ElseIf keyword = key.SURROGATELABEL(0) Then
-                            TempProblem.Surrogate(0).label = CStr(ParmValue(aline, False))
+                            TempProblem.Surrogate(0).label = ParmValue(aline, False)
                         ElseIf keyword = key.SURROGATESENSSPEC(1) Then
                             aline = ParmValue(aline, False)
                             str = MySplit(aline)
@@ -1314,7 +1314,7 @@ Module SELLENOR
         Dim changelog As String = String.Empty
         Try
             ' Any download failure leaves the changelog empty, and the user is then not prompted.
-            changelog = System.Text.Encoding.ASCII.GetString(client.DownloadData(Pkg.ChangeLog)) + String.Empty
+            changelog = System.Text.Encoding.ASCII.GetString(client.DownloadData(Pkg.ChangeLog))
         Catch ex As Exception
             MoreRecentVersionAvailable = False
 

@@ -55,7 +55,6 @@ Public Class gvalues
                 nSelectedg = nTokens(Problem.gList)
                 ' note that the returned value of nSelectedg is one less than the actual # of g's
                 glist.Text = MySeparatedList(Problem.gList)
-                ReDim toks(max.g.len)
                 toks = MySplit(Problem.gList)
                 For ff = 0 To nSelectedg
                     g(ff) = CDbl(toks(ff))

@@ -57,8 +57,7 @@ Partial Public Class nvalues
             If RevisitingProblem Then 'user wishes to revisit problem
                 nGivenN = nTokens(Problem.NList)
                 nlist.Text = MySeparatedList(Problem.NList)
-                Dim valuesfound(nGivenN) As String
-                valuesfound = MySplit(Problem.NList)
+                Dim valuesfound() As String = MySplit(Problem.NList)
                 ' The loops below treat nGivenN as the last index, so they run nGivenN + 1 times.
                 For i = 0 To nGivenN
                     GivenN(i) = valuesfound(i)
