@@ -25,9 +25,9 @@ Public Class NeedAlternateTempDir
 
     Private Sub Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse.Click
         Dim selected_dir As String
-        Dim IsWritableDiretory As Boolean
+        Dim PathIsShortEnough As Boolean
 
-        IsWritableDiretory = False
+        PathIsShortEnough = False
 
         FolderBrowserDialog1.ShowDialog()
         selected_dir = FolderBrowserDialog1.SelectedPath
@@ -35,9 +35,9 @@ Public Class NeedAlternateTempDir
         If selected_dir.Length > 0 Then
             ' Length must be strictly below lmax; with lmax 40, a 40-character path is rejected.
             If selected_dir.Length < AltTempDir.lmax Then
-                IsWritableDiretory = True
+                PathIsShortEnough = True
             End If
-            If IsWritableDiretory Then
+            If PathIsShortEnough Then
                 If IsWritableDirectory(selected_dir) Then
                     ' Stored only after both the length and the writability checks pass.
                     AltTempDir.location = selected_dir
@@ -59,7 +59,7 @@ Public Class NeedAlternateTempDir
         End If
     End Sub
 
-    Private Shadows Function IsWritableDirectory(ByVal path As String) As Boolean
+    Private Function IsWritableDirectory(ByVal path As String) As Boolean
         Dim dirInfo As New System.IO.DirectoryInfo(path)
         Const ReadOnlyAttribute As System.IO.FileAttributes = System.IO.FileAttributes.ReadOnly
 

@@ -1152,29 +1152,29 @@ Module SELLENOR
         'reads the script files in ScriptsTmpdir to collect their labels and output files
         Dim di As New System.IO.DirectoryInfo(ScriptsTmpdir)
         Dim fi As System.IO.FileSystemInfo
-        Dim afile As String
+        Dim aline As String
         Dim r As New Regex("[^:]*:") ' this extracts the key, up to the colon, from the input line
         Dim match As Match
 
         nScripts = 0
         For Each fi In di.GetFileSystemInfos("*.txt")
-            Dim variable As String
+            Dim keyword As String
             If nScripts > UBound(script) Then
                 ReDim Preserve script(UBound(script) + 5)
             End If
             FileOpen(1, fi.FullName, OpenMode.Input)
             ' The first line of each script is not a key line and is skipped.
-            afile = LineInput(1)
+            aline = LineInput(1)
             script(nScripts).lbl = String.Empty
             Do While Not EOF(1)
-                afile = LineInput(1)
-                match = r.Match(afile)
+                aline = LineInput(1)
+                match = r.Match(aline)
                 If match.Success Then
-                    variable = match.Value
-                    If variable = key.OUTFILE Then
-                        script(nScripts).HtmlOutfile = ParmValue(afile, False)
-                    ElseIf variable = key.SCRIPTLABEL Then
-                        script(nScripts).lbl = ParmValue(afile, False)
+                    keyword = match.Value
+                    If keyword = key.OUTFILE Then
+                        script(nScripts).HtmlOutfile = ParmValue(aline, False)
+                    ElseIf keyword = key.SCRIPTLABEL Then
+                        script(nScripts).lbl = ParmValue(aline, False)
                     End If
                 End If
             Loop
@@ -1244,8 +1244,8 @@ Module SELLENOR
         ' SELLENOR Ver. 1.0.0624.30853
         Dim tmpVersion(), tmpMinVersion() As String
         Dim Comparison As Boolean
-        Dim comparison_needsMoreChecking As Boolean = False
-        Dim i1, i2, part, pos, pos1, upbound As Integer
+        Dim PartsDiffer As Boolean = False
+        Dim i1, minPart, versionPart, pos, pos1, upbound As Integer
 
         tmpMinVersion = MinVersion2Resume.Split(".")
         tmpVersion = Output2ResumeVersion.Split(".")
@@ -1253,19 +1253,19 @@ Module SELLENOR
         upbound = UBound(tmpVersion)
         pos = CInt(IIf((pos1 <= upbound), pos1, upbound))
         For i1 = 0 To pos
-            i2 = CInt(tmpMinVersion(i1))
-            part = CInt(tmpVersion(i1))
-            If part > i2 Then
+            minPart = CInt(tmpMinVersion(i1))
+            versionPart = CInt(tmpVersion(i1))
+            If versionPart > minPart Then
                 Comparison = True
-                comparison_needsMoreChecking = True
+                PartsDiffer = True
                 Exit For
-            ElseIf part < i2 Then
+            ElseIf versionPart < minPart Then
                 Comparison = False
-                comparison_needsMoreChecking = True
+                PartsDiffer = True
                 Exit For
             End If
         Next i1
-        If Not comparison_needsMoreChecking Then
+        If Not PartsDiffer Then
             Comparison = upbound >= pos1
         End If
         Return Comparison
@@ -1276,8 +1276,8 @@ Module SELLENOR
     ''' decimal symbol.
     ''' </summary>
     Public Function WithLeadingZero(ByVal strnumber As String) As String
-        Dim pos As Double = CDbl(strnumber)
-        If pos < 1 And pos >= 0 Then
+        Dim value As Double = CDbl(strnumber)
+        If value < 1 And value >= 0 Then
             If strnumber.Substring(0, 1) <> "0" Then Return "0" & strnumber
             Return strnumber
         End If
