@@ -71,7 +71,7 @@ Public Class SettingPaths
         End If
     End Sub
 
-    Private Sub WinBUGSBrowse_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WinBugsBrowse.DragDrop
+    Private Sub WinBugsBrowse_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles WinBugsBrowse.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim items As Object = e.Data.GetData(DataFormats.FileDrop)
             Dim arrFileNames() As String = CType(items, String())
